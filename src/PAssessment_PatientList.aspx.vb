@@ -15,67 +15,6 @@ Imports System.IO
 Public Class PAssessment_PatientList
     Inherits System.Web.UI.Page
 
-    Protected WithEvents Head1 As Global.System.Web.UI.HtmlControls.HtmlHead
-    Protected WithEvents ScriptManger1 As Global.System.Web.UI.ScriptManager
-    Protected WithEvents spTitle As Global.System.Web.UI.HtmlControls.HtmlGenericControl
-    Protected WithEvents DivRightCloseButton As Global.System.Web.UI.HtmlControls.HtmlGenericControl
-    Protected WithEvents UpdateProgess1 As Global.System.Web.UI.UpdateProgress
-    Protected WithEvents hidHeight As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-    Protected WithEvents txtPtNo As Global.System.Web.UI.HtmlControls.HtmlInputText
-    Protected WithEvents txtIpNo As Global.System.Web.UI.HtmlControls.HtmlInputText
-    Protected WithEvents txtAssessmentNo As Global.System.Web.UI.HtmlControls.HtmlInputText
-    Protected WithEvents txtPatName As Global.System.Web.UI.HtmlControls.HtmlInputText
-    Protected WithEvents radAdmitted As Global.System.Web.UI.HtmlControls.HtmlInputRadioButton
-    Protected WithEvents chkLimitIncreased As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
-    Protected WithEvents txtFrmAdmision As Global.System.Web.UI.HtmlControls.HtmlInputText
-    Protected WithEvents txtToAdmision As Global.System.Web.UI.HtmlControls.HtmlInputText
-    Protected WithEvents radDischarge As Global.System.Web.UI.HtmlControls.HtmlInputRadioButton
-    Protected WithEvents chkStayIncreased As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
-    Protected WithEvents txtNStation As Global.System.Web.UI.HtmlControls.HtmlInputText
-    Protected WithEvents hidNStation As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-    Protected WithEvents txtAdmissionReason As Global.System.Web.UI.HtmlControls.HtmlInputText
-    Protected WithEvents hidAdmReason As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-    Protected WithEvents radAll As Global.System.Web.UI.HtmlControls.HtmlInputRadioButton
-    Protected WithEvents cmbSalutation As Global.System.Web.UI.HtmlControls.HtmlSelect
-    Protected WithEvents txtDoctor As Global.System.Web.UI.HtmlControls.HtmlInputText
-    Protected WithEvents hidDoctor As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-    Protected WithEvents txtInsurance As Global.System.Web.UI.HtmlControls.HtmlInputText
-    Protected WithEvents hidInsurance As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-    Protected WithEvents txtCustomer As Global.System.Web.UI.HtmlControls.HtmlInputText
-    Protected WithEvents hidCustomer As Global.System.Web.UI.HtmlControls.HtmlInputHidden
-    Protected WithEvents btnPatientSearch As Global.System.Web.UI.HtmlControls.HtmlButton
-    Protected WithEvents btnClear As Global.System.Web.UI.HtmlControls.HtmlButton
-    Protected WithEvents grdPatientAssesment As Global.System.Web.UI.WebControls.GridView
-    Protected WithEvents btnClose As Global.System.Web.UI.HtmlControls.HtmlGenericControl
-    Protected WithEvents chkSlNo As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
-    Protected WithEvents chkPatientNo As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
-    Protected WithEvents chkIpNo As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
-    Protected WithEvents chkPtName As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
-    Protected WithEvents chkNsandBed As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
-    Protected WithEvents chkAdmmisinDate As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
-    Protected WithEvents chkAdmisionDoctor As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
-    Protected WithEvents chkEstimatedStay As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
-    Protected WithEvents chkCurrentStay As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
-    Protected WithEvents chkInsurance As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
-    Protected WithEvents chkDischargeDate As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
-    Protected WithEvents chkBalenceLimitedAmt As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
-    Protected WithEvents chkNetAmt As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
-    Protected WithEvents chkPatientPay As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
-    Protected WithEvents chkAdvanceCollected As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
-    Protected WithEvents chkCreditAmount As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
-    Protected WithEvents chkCustomer As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
-    Protected WithEvents chkAdmnReason As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
-    Protected WithEvents chkDischargeStatus As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
-    Protected WithEvents chkPaymentMode As Global.System.Web.UI.HtmlControls.HtmlInputCheckBox
-    Protected WithEvents btnOk As Global.System.Web.UI.HtmlControls.HtmlButton
-    Protected WithEvents btndivok As Global.System.Web.UI.HtmlControls.HtmlGenericControl
-    Protected WithEvents UpdatePanel1 As Global.System.Web.UI.UpdatePanel
-    Protected WithEvents btnExportExcel As Global.System.Web.UI.HtmlControls.HtmlButton
-    Protected WithEvents imgViewSearch As Global.System.Web.UI.HtmlControls.HtmlButton
-    Protected WithEvents btnDiv As Global.System.Web.UI.HtmlControls.HtmlGenericControl
-    Protected WithEvents btnDisplyFields As Global.System.Web.UI.HtmlControls.HtmlGenericControl
-    Protected WithEvents form1 As Global.System.Web.UI.HtmlControls.HtmlForm
-
     Dim _grenscript As New GenFunction
 
     Private Sub ShowMessage(ByVal sMessage As String, Optional ByVal bAutoHide As Boolean = True)

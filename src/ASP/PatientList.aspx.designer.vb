@@ -1,8 +1,7 @@
 Option Strict On
 Option Explicit On
 
-Namespace ASP
-Partial Public Class passessment_patientlist_aspx
+Partial Public Class PAssessment_PatientList
 
     '''<summary>
     '''Head1 control.
@@ -544,4 +543,3 @@ Partial Public Class passessment_patientlist_aspx
     '''</remarks>
     Protected WithEvents form1 As Global.System.Web.UI.HtmlControls.HtmlForm
 End Class
-End Namespace

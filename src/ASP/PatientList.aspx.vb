@@ -10,6 +10,7 @@ Imports System.Data.SqlClient
 Namespace ASP
 Partial Public Class passessment_patientlist_aspx
     Inherits Global.PAssessment_PatientList
+    Implements System.Web.SessionState.IRequiresSessionState
 
     Private Shared __initialized As Boolean
     Private Shared __stringResource As Object

@@ -1,0 +1,43 @@
+-- The hospital tables that the patient list reads. Names are stored in upper case.
+CREATE OR REPLACE FUNCTION trunc(timestamp) RETURNS date AS 'SELECT $1::date' LANGUAGE sql IMMUTABLE;
+
+CREATE TABLE SALUTATION (SA_CODE varchar(10) PRIMARY KEY, SAC_ALIAS varchar(20) NOT NULL);
+CREATE TABLE NURSTATION (NS_CODE varchar(10) PRIMARY KEY, NSC_DESC varchar(60) NOT NULL);
+CREATE TABLE DOCTOR (DO_CODE varchar(10) PRIMARY KEY, DOC_NAME varchar(60) NOT NULL);
+CREATE TABLE admnreason (RS_CODE varchar(10) PRIMARY KEY, RSC_DESC varchar(60) NOT NULL);
+CREATE TABLE insurancemaster (IN_CODE varchar(10) PRIMARY KEY, INC_NAME varchar(80) NOT NULL, INC_TYPE varchar(10));
+CREATE TABLE customer (CU_CODE varchar(10) PRIMARY KEY, CUC_NAME varchar(100) NOT NULL);
+CREATE TABLE ROOMCATEGORY (RC_CODE varchar(10) PRIMARY KEY, RCC_DESC varchar(60) NOT NULL);
+CREATE TABLE SURGERY (SR_CODE varchar(10) PRIMARY KEY, SRC_DESC varchar(80) NOT NULL, SRN_AMT numeric(12,2));
+CREATE TABLE ANESTHESIA (AN_CODE varchar(10) PRIMARY KEY, ANC_DESC varchar(80) NOT NULL, ANN_AMT numeric(12,2));
+CREATE TABLE INVESTIGATION (PD_CODE varchar(10) PRIMARY KEY, PDC_DESC varchar(80) NOT NULL, PDN_RATE numeric(12,2));
+
+CREATE TABLE IPADMISS (
+    IP_NO varchar(10) PRIMARY KEY,
+    PT_NO varchar(10) NOT NULL,
+    SA_CODE varchar(10) REFERENCES SALUTATION,
+    PTC_PTNAME varchar(100) NOT NULL,
+    IPD_DATE timestamp NOT NULL,
+    IPD_DISCHARGEDATE timestamp,
+    IPC_STATUS varchar(10),
+    NS_CODE varchar(10) REFERENCES NURSTATION,
+    IPC_BEDNO varchar(10),
+    DO_CODE varchar(10) REFERENCES DOCTOR,
+    RS_CODE varchar(10) REFERENCES admnreason,
+    IN_CODE varchar(10) REFERENCES insurancemaster,
+    CU_CODE varchar(10) REFERENCES customer,
+    IPC_PAYMODE varchar(20)
+);
+
+CREATE TABLE PATIENTASSESSMENT (
+    PAC_ASSMENTNO varchar(20) PRIMARY KEY,
+    IP_NO varchar(10) NOT NULL REFERENCES IPADMISS,
+    MH_CODE varchar(10) NOT NULL,
+    PAC_ASSREASONCODE varchar(2) NOT NULL,
+    PAN_BALLIMITAMT numeric(12,2),
+    PAN_NETAMOUNT numeric(12,2),
+    PAN_PATIENTPAYABLE numeric(12,2),
+    PAN_ADVANCEAMOUNT numeric(12,2),
+    PAN_CREDITLIMIT numeric(12,2),
+    PAN_ESTIMATEDDAYS numeric(5)
+);
