@@ -74,6 +74,8 @@ Public Class PAssessment_PatientList
         Dim roomtype_bll As New PAssessmentBLL
         Dim investigationbll As New InvestigationBLL
         Dim insurancebll As New InsuranceBLL
+        Dim nursestationbll As New NurseStationBLL
+        Dim doctorbll As New DoctorBLL
         Dim _dtm As New DataTable
         Dim strHTML As New StringBuilder()
         strHTML.Append("")
@@ -193,6 +195,36 @@ Public Class PAssessment_PatientList
 
                     For Each row As DataRow In _dtm.Rows
                         strHTML.AppendLine("<li><a href=""javascript:InsertInvestigation('" & ScriptArgument(row("PDC_DESC")) & "','" & ScriptArgument(row("PD_CODE")) & "','" & ScriptArgument(row("RATE")) & "');"">" & HighlightFilter(row.Item("PDC_DESC").ToString, paramData.Item("sFilter")) & "</a></li>")
+                    Next
+
+                    If _dtm.Rows.Count > 0 Then
+                        strHTML.AppendLine("</Ul>")
+                    End If
+
+                Case "NurseStation"
+                    _dtm = nursestationbll.GetNurseStation(paramData.Item("sFilter"))
+
+                    If _dtm.Rows.Count > 0 Then
+                        strHTML.AppendLine("<Ul>")
+                    End If
+
+                    For Each row As DataRow In _dtm.Rows
+                        strHTML.AppendLine("<li><a href=""javascript:InsertNurseStation('" & ScriptArgument(row("NSC_DESC")) & "','" & ScriptArgument(row("NS_CODE")) & "');"">" & HighlightFilter(row.Item("NSC_DESC").ToString, paramData.Item("sFilter")) & "</a></li>")
+                    Next
+
+                    If _dtm.Rows.Count > 0 Then
+                        strHTML.AppendLine("</Ul>")
+                    End If
+
+                Case "Doctor"
+                    _dtm = doctorbll.GetDoctor(paramData.Item("sFilter"))
+
+                    If _dtm.Rows.Count > 0 Then
+                        strHTML.AppendLine("<Ul>")
+                    End If
+
+                    For Each row As DataRow In _dtm.Rows
+                        strHTML.AppendLine("<li><a href=""javascript:InsertDoctor('" & ScriptArgument(row("DOC_NAME")) & "','" & ScriptArgument(row("DO_CODE")) & "');"">" & HighlightFilter(row.Item("DOC_NAME").ToString, paramData.Item("sFilter")) & "</a></li>")
                     Next
 
                     If _dtm.Rows.Count > 0 Then
@@ -482,19 +514,19 @@ Public Class PAssessment_PatientList
             GvPatientAssessment.Columns(0).Visible = False
         End If
         If (chkPatientNo.Checked = True) Then
-            GvPatientAssessment.Columns(1).Visible = True
-        Else
-            GvPatientAssessment.Columns(1).Visible = False
-        End If
-        If (chkIpNo.Checked = True) Then
             GvPatientAssessment.Columns(2).Visible = True
         Else
             GvPatientAssessment.Columns(2).Visible = False
         End If
-        If (chkPtName.Checked = True) Then
+        If (chkIpNo.Checked = True) Then
             GvPatientAssessment.Columns(3).Visible = True
         Else
             GvPatientAssessment.Columns(3).Visible = False
+        End If
+        If (chkPtName.Checked = True) Then
+            GvPatientAssessment.Columns(4).Visible = True
+        Else
+            GvPatientAssessment.Columns(4).Visible = False
         End If
         If (chkNsandBed.Checked = True) Then
             GvPatientAssessment.Columns(5).Visible = True
