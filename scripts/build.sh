@@ -4,7 +4,7 @@ set -euo pipefail
 cd "$(dirname "$0")/.."
 dotnet build src/App.vbproj -nologo -v:q
 dotnet build stubs/Stubs.vbproj -nologo -v:q
-[ -d node_modules/jquery ] || npm install --no-audit --no-fund
+[ -d node_modules/jquery ] || npm ci --no-audit --no-fund
 mkdir -p src/Scripts src/CSS src/jqueryui/css/cupertino
 cp node_modules/jquery/dist/jquery.min.js node_modules/jquery-ui-dist/jquery-ui.min.js \
    node_modules/jquery-datetimepicker/build/jquery.datetimepicker.full.min.js src/Scripts/

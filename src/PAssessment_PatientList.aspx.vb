@@ -296,6 +296,8 @@ Public Class PAssessment_PatientList
             Response.Output.Write(sw.ToString())
 
             Response.Flush()
+            ' Mono's Response.End does not always stop the page; nothing written after the grid is sent.
+            Response.SuppressContent = True
             Response.[End]()
 
 
