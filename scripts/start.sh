@@ -13,14 +13,21 @@ mkdir -p "$RUN/nginx"
 # PostgreSQL refuses to run as root: as root, the cluster belongs to the postgres user.
 PGBIN=$(ls -d /usr/lib/postgresql/*/bin | sort -V | tail -n 1)
 AS_PG=()
-if [ "$(id -u)" = 0 ]; then AS_PG=(runuser -u postgres --); fi
-if [ ! -f "$RUN/pgdata/PG_VERSION" ]; then
-  mkdir -p "$RUN/pgdata"
-  [ "$(id -u)" = 0 ] && chown postgres: "$RUN/pgdata"
-  "${AS_PG[@]}" "$PGBIN/initdb" -D "$RUN/pgdata" -U postgres --auth=trust >"$RUN/initdb.log"
+if [ "$(id -u)" = 0 ]; then
+  AS_PG=(runuser -u postgres --)
+  # Where the checkout's folders are closed to the postgres user, the cluster lives in /var/tmp, linked from .run.
+  if [ ! -e "$RUN/pgdata" ] && ! runuser -u postgres -- test -x "$RUN"; then
+    ln -s "$(mktemp -d /var/tmp/patientlist-pgdata.XXXXXX)" "$RUN/pgdata"
+  fi
+fi
+mkdir -p "$RUN/pgdata"
+PGDATA=$(readlink -f "$RUN/pgdata")
+if [ ! -f "$PGDATA/PG_VERSION" ]; then
+  [ "$(id -u)" = 0 ] && chown postgres: "$PGDATA"
+  "${AS_PG[@]}" "$PGBIN/initdb" -D "$PGDATA" -U postgres --auth=trust >"$RUN/initdb.log"
   NEWDB=1
 fi
-"${AS_PG[@]}" "$PGBIN/pg_ctl" -D "$RUN/pgdata" -l "$RUN/pgdata/server.log" -w \
+"${AS_PG[@]}" "$PGBIN/pg_ctl" -D "$PGDATA" -l "$PGDATA/server.log" -w \
   -o "-h 127.0.0.1 -p 5544 -k /tmp" start >/dev/null
 if [ "${NEWDB:-0}" = 1 ]; then
   psql -h 127.0.0.1 -p 5544 -U postgres -q -c "CREATE ROLE hospital LOGIN" -c "CREATE DATABASE hospital OWNER hospital"
