@@ -9,7 +9,7 @@ Public Class PageTests
         Db.Exec("INSERT INTO SALUTATION VALUES (@p0, @p1)", salutation, "Dr" & salutation)
         Dim session = PageSession.SignedIn(Db.NewCode("H"))
 
-        Assert.Matches("<option value=""" & salutation & """>Dr" & salutation & "</option>", session.Html)
+        Assert.Contains("<option value=""" & salutation & """>Dr" & salutation & "</option>", session.Html)
         Assert.Equal(PageSession.Dates(0), session.FieldValue("txtToAdmision"))
         Assert.Equal(Date.Today.AddYears(-1).ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture), session.FieldValue("txtFrmAdmision"))
         Assert.Contains("$('#radAdmitted').prop('checked', true);", session.Html)
