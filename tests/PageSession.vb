@@ -118,10 +118,10 @@ Public Module Db
         Return Tag & letter & Threading.Interlocked.Increment(_counter).ToString("00000")
     End Function
 
+    Private ReadOnly Connection As String = XDocument.Load(Path.Combine(PageSession.RepositoryRoot, "src", "web.config"))...<connectionStrings>.<add>.@connectionString
+
     Public Sub Exec(ByVal sql As String, ByVal ParamArray values() As Object)
-        Dim config = XDocument.Load(Path.Combine(PageSession.RepositoryRoot, "src", "web.config"))
-        Dim connection As String = config...<connectionStrings>.<add>.@connectionString
-        Using con As New NpgsqlConnection(connection)
+        Using con As New NpgsqlConnection(Connection)
             con.Open()
             Using cmd As New NpgsqlCommand(sql, con)
                 For i As Integer = 0 To values.Length - 1
