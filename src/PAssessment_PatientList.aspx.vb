@@ -473,6 +473,11 @@ Public Class PAssessment_PatientList
             End If
         Catch ex As Exception
             _DtIP.Dispose()
+            _Gfunction.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & Request.RawUrl, ex, "", "")
+            grdPatientAssesment.DataSource = Nothing
+            grdPatientAssesment.DataBind()
+            _grenscript.RunScript(Me, "ShowError('Error','Search failed, please try again.');", False)
+            _grenscript.RunScript(Me, " $('#searchDiv').show(); $('#imgViewSearch').hide(); $('#divGridViews').hide();$('#btnDisplyFields').hide();", True)
         End Try
 
 

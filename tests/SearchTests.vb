@@ -64,4 +64,14 @@ Public Class SearchTests
         Assert.Empty(session.AssessmentNumbers())
     End Sub
 
+    <Fact>
+    Public Sub ASearchThatFailsSaysSo()
+        Dim signedIn = PageSession.SignedIn(Db.NewCode("H"))
+        Dim expired As New PageSession() With {.Html = signedIn.Html}
+
+        expired.Search()
+
+        Assert.Contains("ShowError('Error','", expired.Html)
+    End Sub
+
 End Class
