@@ -252,9 +252,9 @@ Public Class PAssessment_PatientList
     Private Shared Function HighlightFilter(ByVal text As String, ByVal sFilter As String) As String
         Dim result As New StringBuilder()
         Dim lastIndex As Integer = 0
-        For Each m As Match In Regex.Matches(text, sFilter.Replace(".", "\."), RegexOptions.IgnoreCase)
+        For Each m As Match In Regex.Matches(text, Regex.Escape(sFilter), RegexOptions.IgnoreCase)
             result.Append(HttpUtility.HtmlEncode(text.Substring(lastIndex, m.Index - lastIndex)))
-            result.Append("<span style='color:red'>" + HttpUtility.HtmlEncode(sFilter) + "</span>")
+            result.Append("<span style='color:red'>" + HttpUtility.HtmlEncode(m.Value) + "</span>")
             lastIndex = m.Index + m.Length
         Next
         result.Append(HttpUtility.HtmlEncode(text.Substring(lastIndex)))

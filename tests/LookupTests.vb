@@ -24,17 +24,17 @@ Public Class LookupTests
 
         Assert.Single(Regex.Matches(answer, "<li>"))
         Assert.Contains("href=""javascript:" & insert & "('ITEM " & word & " O\u0027NEIL','" & code & "'", answer)
-        Assert.Contains("ITEM <span style='color:red'>" & word.ToLower() & "</span> O&#39;NEIL</a>", answer)
+        Assert.Contains("ITEM <span style='color:red'>" & word & "</span> O&#39;NEIL</a>", answer)
     End Sub
 
     <Fact>
-    Public Sub AFilterThatIsNoValidPatternAnswersZeroAndIsLogged()
-        Dim word As String = Db.NewCode("W")
-        Db.AddMaster("admnreason", "BAD (" & word)
+    Public Sub AnErrorAnswersZeroAndIsLogged()
         Dim log As String = Path.Combine(PageSession.RepositoryRoot, "src", "App_Data", "ErrorLog.txt")
+        Dim logged = Function() If(File.Exists(log), Regex.Matches(File.ReadAllText(log), "Method : LoadAjax , Exception: ").Count, 0)
+        Dim before As Integer = logged()
 
-        Assert.Equal("0", PageSession.LoadAjax("AddReason", "(" & word))
-        Assert.Contains(File.ReadAllLines(log), Function(line) line.Contains("Method : LoadAjax , Exception: ") AndAlso line.Contains("(" & word))
+        Assert.Equal("0", PageSession.LoadAjax("AddReason", Nothing))
+        Assert.Equal(before + 1, logged())
     End Sub
 
     <Fact>

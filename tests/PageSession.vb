@@ -93,10 +93,10 @@ Public Class PageSession
         Return Regex.Matches(tag, "([\w-]+)=""([^""]*)""").Cast(Of Match)().ToDictionary(Function(m) m.Groups(1).Value, Function(m) HttpUtility.HtmlDecode(m.Groups(2).Value))
     End Function
 
-    ''' <summary>Calls the page's LoadAjax web method as the page script does and returns its answer.</summary>
+    ''' <summary>Calls the page's LoadAjax web method as the page script does and returns its answer; a filter of Nothing is sent as null.</summary>
     Public Shared Function LoadAjax(ByVal type As String, ByVal filter As String) As String
         Using client As New HttpClient()
-            Dim body As String = "{""paramData"":{""Type"":""" & type & """,""sFilter"":""" & HttpUtility.JavaScriptStringEncode(filter) & """}}"
+            Dim body As String = "{""paramData"":{""Type"":""" & type & """,""sFilter"":" & If(filter Is Nothing, "null", """" & HttpUtility.JavaScriptStringEncode(filter) & """") & "}}"
             Dim answer As String = client.PostAsync(BaseUrl & PagePath & "/LoadAjax", New StringContent(body, Encoding.UTF8, "application/json")).Result.Content.ReadAsStringAsync().Result
             Return Regex.Unescape(Regex.Match(answer, "^\{""d"":""(.*)""\}$", RegexOptions.Singleline).Groups(1).Value)
         End Using
