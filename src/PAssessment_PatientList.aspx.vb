@@ -324,7 +324,7 @@ Public Class PAssessment_PatientList
         Dim _DtFrm As DateTime
         _BolValid = _Gfunction.ConvertToDate(txtFrmAdmision.Value, _DtFrm, "dd/MM/yyyy")
         Dim _DtTo As DateTime
-        _BolValid = _Gfunction.ConvertToDate(txtToAdmision.Value, _DtTo, "dd/MM/yyyy")
+        _BolValid = _Gfunction.ConvertToDate(txtToAdmision.Value, _DtTo, "dd/MM/yyyy") And _BolValid
         Dim _CurrentDate As Date = Date.Today
         Dim _LastYearDate As Date = Date.Now.AddYears(-1)
         Try
@@ -432,6 +432,12 @@ Public Class PAssessment_PatientList
                 _condition = _condition + " AND PATIENTASSESSMENT.PAC_ASSMENTNO LIKE'%" + txtAssessmentNo.Value.Trim.ToUpper.Replace("'", "") + "%' "
             End If
             'Patient Assesment No Values End Here
+            If (Not _BolValid And txtFrmAdmision.Value.Trim.Length > 0 And txtToAdmision.Value.Trim.Length > 0) Then
+                _grenscript.RunScript(Me, "ShowError('Warning','Please check from date and to date');", False)
+                _grenscript.RunScript(Me, " $('#searchDiv').show();  $('#imgViewSearch').hide(); $('#divGridViews').hide();$('#btnDisplyFields').hide();", True)
+                txtFrmAdmision.Focus()
+                Exit Sub
+            End If
             If _DtFrm.Date > _DtTo.Date Then
                 _grenscript.RunScript(Me, "ShowError('Warning','From Date should be less than To Date.');", False)
                 _grenscript.RunScript(Me, " $('#searchDiv').show();  $('#imgViewSearch').hide(); $('#divGridViews').hide();$('#btnDisplyFields').hide();", True)
