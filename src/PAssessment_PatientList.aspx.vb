@@ -304,6 +304,11 @@ Public Class PAssessment_PatientList
         Catch ex As Exception
             Dim strEx As String
             strEx = ex.ToString
+            If Not TypeOf ex Is System.Threading.ThreadAbortException Then
+                _grenscript.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & Request.RawUrl, ex, "", "")
+                Response.ClearHeaders()
+                _grenscript.RunScript(Me, "ShowError('Error','Export failed, please try again.');", False)
+            End If
         End Try
     End Sub
 
