@@ -15,7 +15,7 @@ Imports System.IO
 Public Class PAssessment_PatientList
     Inherits System.Web.UI.Page
 
-    Dim _grenscript As New GenFunction
+    Dim _genScript As New GenFunction
 
     Private Sub ShowMessage(ByVal sMessage As String, Optional ByVal bAutoHide As Boolean = True)
         Dim script As String
@@ -58,15 +58,15 @@ Public Class PAssessment_PatientList
             cmbSalutation.DataBind()
             cmbSalutation.Items.Insert(0, defaultItem)
 
-            _grenscript.RunScript(Me, "  $('#radAdmitted').prop('checked', true);", True)
-            _grenscript.RunScript(Me, "$('#imgViewSearch').hide();", True)
-            _grenscript.RunScript(Me, " $('#searchDiv').show(); $('#imgViewSearch').hide(); $('#divGridViews').hide();$('#btnDisplyFields').hide();", True)
+            _genScript.RunScript(Me, "  $('#radAdmitted').prop('checked', true);", True)
+            _genScript.RunScript(Me, "$('#imgViewSearch').hide();", True)
+            _genScript.RunScript(Me, " $('#searchDiv').show(); $('#imgViewSearch').hide(); $('#divGridViews').hide();$('#btnDisplyFields').hide();", True)
             txtFrmAdmision.Value = Date.Now.AddYears(-1).ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
             txtToAdmision.Value = Date.Now.ToString("dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture)
             txtPtNo.Focus()
 
         End If
-        _grenscript.RunScript(Me, "FrDate();ToDate();", False)
+        _genScript.RunScript(Me, "FrDate();ToDate();", False)
     End Sub
 
     <WebMethod()> _
@@ -263,12 +263,12 @@ Public Class PAssessment_PatientList
 
     Protected Sub btnPatientSearch_ServerClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPatientSearch.ServerClick
         If ((txtFrmAdmision.Value.Trim.Length = 0) And (txtToAdmision.Value.Trim.Length > 0)) Then
-            _grenscript.RunScript(Me, "ShowError('Warning','Please check from date ');", False)
-            _grenscript.RunScript(Me, " $('#searchDiv').show();  $('#imgViewSearch').hide(); $('#divGridViews').hide();$('#btnDisplyFields').hide();", True)
+            _genScript.RunScript(Me, "ShowError('Warning','Please check from date ');", False)
+            _genScript.RunScript(Me, " $('#searchDiv').show();  $('#imgViewSearch').hide(); $('#divGridViews').hide();$('#btnDisplyFields').hide();", True)
             txtFrmAdmision.Focus()
         ElseIf ((txtFrmAdmision.Value.Trim.Length > 0) And (txtToAdmision.Value.Trim.Length = 0)) Then
-            _grenscript.RunScript(Me, "ShowError('Warning','Please check to date ');", False)
-            _grenscript.RunScript(Me, " $('#searchDiv').show();  $('#imgViewSearch').hide(); $('#divGridViews').hide();$('#btnDisplyFields').hide();", True)
+            _genScript.RunScript(Me, "ShowError('Warning','Please check to date ');", False)
+            _genScript.RunScript(Me, " $('#searchDiv').show();  $('#imgViewSearch').hide(); $('#divGridViews').hide();$('#btnDisplyFields').hide();", True)
             txtToAdmision.Focus()
         Else
             Call patientAssesmentSearch()
@@ -305,9 +305,9 @@ Public Class PAssessment_PatientList
             Dim strEx As String
             strEx = ex.ToString
             If Not TypeOf ex Is System.Threading.ThreadAbortException Then
-                _grenscript.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & Request.RawUrl, ex, "", "")
+                _genScript.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & Request.RawUrl, ex, "", "")
                 Response.ClearHeaders()
-                _grenscript.RunScript(Me, "ShowError('Error','Export failed, please try again.');", False)
+                _genScript.RunScript(Me, "ShowError('Error','Export failed, please try again.');", False)
             End If
         End Try
     End Sub
@@ -345,7 +345,7 @@ Public Class PAssessment_PatientList
             If (txtPtNo.Value.Trim.Length > 0) Then
                 Dim BPat As New PatientBLL
                 txtPtNo.Value = BPat.PatientNumberConvert(txtPtNo.Value.Trim)
-                _grenscript.RunScript(Me, "$('#txtPtNo').val('" & HttpUtility.JavaScriptStringEncode(txtPtNo.Value) & "')", True)
+                _genScript.RunScript(Me, "$('#txtPtNo').val('" & HttpUtility.JavaScriptStringEncode(txtPtNo.Value) & "')", True)
                 _condition = _condition + " AND IPADMISS.PT_NO= '" & txtPtNo.Value.Trim.Replace("'", "''") & "' "
             End If
             ' Patient Number Search End Here
@@ -354,7 +354,7 @@ Public Class PAssessment_PatientList
             If (txtIpNo.Value.Trim.Length > 0) Then
                 Dim BPat As New PatientBLL
                 txtIpNo.Value = BPat.PatientNumberConvert(txtIpNo.Value.Trim)
-                _grenscript.RunScript(Me, "$('#txtIpNo').val('" & HttpUtility.JavaScriptStringEncode(txtIpNo.Value) & "')", True)
+                _genScript.RunScript(Me, "$('#txtIpNo').val('" & HttpUtility.JavaScriptStringEncode(txtIpNo.Value) & "')", True)
                 _condition = _condition + " AND IPADMISS.IP_NO = '" & txtIpNo.Value.Trim.Replace("'", "''") & "'  "
             End If
             ' Ip Number Search  End Here
@@ -438,14 +438,14 @@ Public Class PAssessment_PatientList
             End If
             'Patient Assesment No Values End Here
             If (Not _BolValid And txtFrmAdmision.Value.Trim.Length > 0 And txtToAdmision.Value.Trim.Length > 0) Then
-                _grenscript.RunScript(Me, "ShowError('Warning','Please check from date and to date');", False)
-                _grenscript.RunScript(Me, " $('#searchDiv').show();  $('#imgViewSearch').hide(); $('#divGridViews').hide();$('#btnDisplyFields').hide();", True)
+                _genScript.RunScript(Me, "ShowError('Warning','Please check from date and to date');", False)
+                _genScript.RunScript(Me, " $('#searchDiv').show();  $('#imgViewSearch').hide(); $('#divGridViews').hide();$('#btnDisplyFields').hide();", True)
                 txtFrmAdmision.Focus()
                 Exit Sub
             End If
             If _DtFrm.Date > _DtTo.Date Then
-                _grenscript.RunScript(Me, "ShowError('Warning','From Date should be less than To Date.');", False)
-                _grenscript.RunScript(Me, " $('#searchDiv').show();  $('#imgViewSearch').hide(); $('#divGridViews').hide();$('#btnDisplyFields').hide();", True)
+                _genScript.RunScript(Me, "ShowError('Warning','From Date should be less than To Date.');", False)
+                _genScript.RunScript(Me, " $('#searchDiv').show();  $('#imgViewSearch').hide(); $('#divGridViews').hide();$('#btnDisplyFields').hide();", True)
                 txtFrmAdmision.Focus()
                 Exit Sub
             End If
@@ -468,7 +468,7 @@ Public Class PAssessment_PatientList
                     txtPtNo.Focus()
                 End If
 
-                _grenscript.RunScript(Me, " $('#searchDiv').show(); $('#imgViewSearch').hide(); $('#divGridViews').hide();$('#btnDisplyFields').hide();", True)
+                _genScript.RunScript(Me, " $('#searchDiv').show(); $('#imgViewSearch').hide(); $('#divGridViews').hide();$('#btnDisplyFields').hide();", True)
 
             Else
                 If (Val(hidHeight.Value) > 1) Then
@@ -476,7 +476,7 @@ Public Class PAssessment_PatientList
                 End If
                 grdPatientAssesment.DataSource = _DtIP
                 grdPatientAssesment.DataBind()
-                _grenscript.RunScript(Me, " $('#searchDiv').hide();$('#imgViewSearch').show();$('#divGridViews').show();$('#btnDisplyFields').show();", True)
+                _genScript.RunScript(Me, " $('#searchDiv').hide();$('#imgViewSearch').show();$('#divGridViews').show();$('#btnDisplyFields').show();", True)
                 If (txtFrmAdmision.Value.Trim.Length = 0 And txtToAdmision.Value.Trim.Length = 0) Then
                     ShowMessage("Result from " + _LastYearDate.ToString("dd-MM-yyyy") + " to " + _CurrentDate.ToString("dd-MM-yyyy") + "" + "", True)
                 End If
@@ -487,8 +487,8 @@ Public Class PAssessment_PatientList
             _Gfunction.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & Request.RawUrl, ex, "", "")
             grdPatientAssesment.DataSource = Nothing
             grdPatientAssesment.DataBind()
-            _grenscript.RunScript(Me, "ShowError('Error','Search failed, please try again.');", False)
-            _grenscript.RunScript(Me, " $('#searchDiv').show(); $('#imgViewSearch').hide(); $('#divGridViews').hide();$('#btnDisplyFields').hide();", True)
+            _genScript.RunScript(Me, "ShowError('Error','Search failed, please try again.');", False)
+            _genScript.RunScript(Me, " $('#searchDiv').show(); $('#imgViewSearch').hide(); $('#divGridViews').hide();$('#btnDisplyFields').hide();", True)
         End Try
 
 
@@ -524,7 +524,6 @@ Public Class PAssessment_PatientList
     End Sub
 
     Protected Sub btnOk_ServerClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOk.ServerClick
-        Dim _genScript As New GenFunction
         Dim GvPatientAssessment As GridView = grdPatientAssesment
         If (chkSlNo.Checked = True) Then
             GvPatientAssessment.Columns(0).Visible = True
