@@ -71,7 +71,7 @@ Public Class PAssessment_PatientList
 
     <WebMethod()> _
     Public Shared Function LoadAjax(ByVal paramData As Dictionary(Of String, String)) As String
-        Dim roomtype_bll As New PAssessmentBLL
+        Dim passessmentbll As New PAssessmentBLL
         Dim investigationbll As New InvestigationBLL
         Dim insurancebll As New InsuranceBLL
         Dim nursestationbll As New NurseStationBLL
@@ -85,7 +85,7 @@ Public Class PAssessment_PatientList
         Try
             Select Case paramData.Item("Type")
                 Case "Room"
-                    _dtm = roomtype_bll.GetRoomType(paramData.Item("sFilter"), "", "")
+                    _dtm = passessmentbll.GetRoomType(paramData.Item("sFilter"), "", "")
 
                     If _dtm.Rows.Count > 0 Then
                         strHTML.AppendLine("<Ul>")
@@ -100,7 +100,7 @@ Public Class PAssessment_PatientList
                     End If
 
                 Case "AddReason"
-                    _dtm = roomtype_bll.GetAdmissionReason(paramData.Item("sFilter"), "")
+                    _dtm = passessmentbll.GetAdmissionReason(paramData.Item("sFilter"), "")
 
                     If _dtm.Rows.Count > 0 Then
                         strHTML.AppendLine("<Ul>")
@@ -129,7 +129,7 @@ Public Class PAssessment_PatientList
                     End If
 
                 Case "Company"
-                    _dtm = roomtype_bll.GetCompanyName(paramData.Item("sFilter"))
+                    _dtm = passessmentbll.GetCompanyName(paramData.Item("sFilter"))
                     If _dtm.Rows.Count > 0 Then
                         strHTML.AppendLine("<Ul>")
                     End If
@@ -157,7 +157,7 @@ Public Class PAssessment_PatientList
                     End If
 
                 Case "Surgery"
-                    _dtm = roomtype_bll.GetSurgery(paramData.Item("sFilter"), "")
+                    _dtm = passessmentbll.GetSurgery(paramData.Item("sFilter"), "")
 
                     If _dtm.Rows.Count > 0 Then
                         strHTML.AppendLine("<Ul>")
@@ -172,7 +172,7 @@ Public Class PAssessment_PatientList
                     End If
 
                 Case "Anesthesia"
-                    _dtm = roomtype_bll.GetAnesthesiaTYpe(paramData.Item("sFilter"), "", "", "")
+                    _dtm = passessmentbll.GetAnesthesiaTYpe(paramData.Item("sFilter"), "", "", "")
 
                     If _dtm.Rows.Count > 0 Then
                         strHTML.AppendLine("<Ul>")
