@@ -172,7 +172,7 @@ Public Class PAssessment_PatientList
                     End If
 
                 Case "Anesthesia"
-                    _dtm = passessmentbll.GetAnesthesiaTYpe(paramData.Item("sFilter"), "", "", "")
+                    _dtm = passessmentbll.GetAnesthesiaType(paramData.Item("sFilter"), "", "", "")
 
                     If _dtm.Rows.Count > 0 Then
                         strHTML.AppendLine("<Ul>")

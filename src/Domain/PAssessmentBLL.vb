@@ -22,7 +22,7 @@ Namespace Cylaza.Mediware.CAS.Domain
             Return DataAccess.Lookup("SRC_DESC, SR_CODE, SRN_AMT AS AMT", "SURGERY", "SRC_DESC", sFilter)
         End Function
 
-        Public Function GetAnesthesiaTYpe(ByVal sFilter As String, ByVal sSurgery As String, ByVal sRoom As String, ByVal sCategory As String) As DataTable
+        Public Function GetAnesthesiaType(ByVal sFilter As String, ByVal sSurgery As String, ByVal sRoom As String, ByVal sCategory As String) As DataTable
             Return DataAccess.Lookup("ANC_DESC, AN_CODE, ANN_AMT AS AMT", "ANESTHESIA", "ANC_DESC", sFilter)
         End Function
 
