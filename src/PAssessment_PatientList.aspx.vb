@@ -43,10 +43,6 @@ Public Class PAssessment_PatientList
             End If
             Dim _gfunction As New GenFunction
             Dim salutation As Cylaza.Mediware.CAS.Domain.SalutationBLL = New SalutationBLL
-            Dim nurseStation As Cylaza.Mediware.CAS.Domain.NurseStationBLL = New NurseStationBLL
-            Dim setting As Cylaza.Mediware.CAS.Domain.SettingsBLL = New SettingsBLL
-            Dim BPPT As Cylaza.Mediware.CAS.Domain.PAssessmentBLL = New PAssessmentBLL
-            Dim doc As Cylaza.Mediware.CAS.Domain.DoctorBLL = New DoctorBLL
             Dim _dt As New DataTable
             _gfunction.CheckSession()
             Dim defaultItem As WebControls.ListItem
@@ -302,8 +298,6 @@ Public Class PAssessment_PatientList
 
 
         Catch ex As Exception
-            Dim strEx As String
-            strEx = ex.ToString
             If Not TypeOf ex Is System.Threading.ThreadAbortException Then
                 _genScript.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & Request.RawUrl, ex, "", "")
                 Response.ClearHeaders()
@@ -449,7 +443,6 @@ Public Class PAssessment_PatientList
                 txtFrmAdmision.Focus()
                 Exit Sub
             End If
-            Dim _colum As New DataColumn
 
             _condition = _condition & " and PATIENTASSESSMENT.mh_code='" & Session("HoCode").ToString().Trim & "'"
 
