@@ -42,7 +42,7 @@ Public Class PAssessment_PatientList
                 DivRightCloseButton.Visible = False
             End If
             Dim _gfunction As New GenFunction
-            Dim salutation As Cylaza.Mediware.CAS.Domain.SalutationBLL = New SalutationBLL
+            Dim salutation As New SalutationBLL
             Dim _dt As New DataTable
             _gfunction.CheckSession()
             Dim defaultItem As WebControls.ListItem
